@@ -32,9 +32,8 @@ Public Class ClassSimulation
         Dim V, Vn, j1n, j2n, j3n, j4n As Double
         Dim Theta, Thetan, l1n, l2n, l3n, l4n As Double
 
-        ' Double pixel positions are rounded on assignment; a value beyond the Long range, or NaN,
-        ' throws here, before DrawPoint's error handling.
-        Dim PixelX, PixelY As Long
+        ' Pixel positions stay Double, so a NaN or huge one reaches DrawPoint, which skips it.
+        Dim PixelX, PixelY As Double
 
         SimulationRunning = True
 

@@ -98,4 +98,18 @@ Public Class FormMainTests
         Assert.Equal(500D, afterOk)
         Assert.Equal(500D, afterCancel)
     End Sub
+
+    <Fact>
+    Public Sub RunGoesOnPastTheStateTurningNaNUntilStop()
+        WithSettings(Sub(settings)
+                         settings.nudCurrent.Value = 0.00000000001D
+                         settings.nudTimeStep.Value = 0.00000001D
+                         settings.buttonOK.PerformClick()
+                     End Sub)
+
+        ' At this time increment the state turns NaN after about 17,000 steps.
+        RunUntilStop(Main.buttonStart, 3000)
+
+        Assert.False(Main.buttonStop.Enabled)
+    End Sub
 End Class
