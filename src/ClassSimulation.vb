@@ -28,9 +28,9 @@ Public Class ClassSimulation
     Private Cs0 As Double = 0.0000000000006
 
     Public Sub StartSimulation(Optional ByVal TracePlot As Boolean = False)
-        Dim X, Xn, k1n, k2n, k3n, k4n As Double
-        Dim V, Vn, j1n, j2n, j3n, j4n As Double
-        Dim Theta, Thetan, l1n, l2n, l3n, l4n As Double
+        Dim Voltage, NextVoltage, l1n, l2n, l3n, l4n As Double
+        Dim Current, NextCurrent, k1n, k2n, k3n, k4n As Double
+        Dim Theta, NextTheta, j1n, j2n, j3n, j4n As Double
 
         ' Pixel positions stay Double, so a NaN or huge one reaches DrawPoint, which skips it.
         Dim PixelX, PixelY As Double
@@ -54,16 +54,16 @@ Public Class ClassSimulation
 
         ' initialize variables
         Theta = 0
-        X = 0
-        Vn = 0
+        Voltage = 0
+        Current = 0
 
         ' StartSimulation returns only after EndSimulation clears the flag; DoEvents is what lets
         ' the Stop click run.
         Do
             ' Plot point
             If Not TracePlot Then
-                PixelX = formMain.XPosition(X)
-                PixelY = formMain.YPosition(Vn)
+                PixelX = formMain.XPosition(Voltage)
+                PixelY = formMain.YPosition(Current)
             Else
                 ' Only trace mode wraps Theta; subtracting whole cycles keeps the sine drive
                 ' continuous across the screen clear.
@@ -71,37 +71,37 @@ Public Class ClassSimulation
                     Theta = Theta - cycles * 2 * Math.PI
                     formMain.ClearCanvas()
                 End If
-                PixelY = formMain.VoltagePosition(X)
+                PixelY = formMain.VoltagePosition(Voltage)
                 PixelX = formMain.ThetaPosition(Theta, cycles)
             End If
             formMain.DrawPoint(PixelX, PixelY, Color.Blue)
 
             ' calculate constants
-            k1n = fI(X, Vn, Theta)
-            l1n = fV(X, Vn, Theta)
-            j1n = ftheta(X, Vn, Theta)
+            k1n = fI(Voltage, Current, Theta)
+            l1n = fV(Voltage, Current, Theta)
+            j1n = ftheta(Voltage, Current, Theta)
 
-            k2n = fI(X + 0.5 * dt * l1n, Vn + 0.5 * dt * k1n, Theta + 0.5 * dt * j1n)
-            l2n = fV(X + 0.5 * dt * l1n, Vn + 0.5 * dt * k1n, Theta + 0.5 * dt * j1n)
-            j2n = ftheta(X + 0.5 * dt * l1n, Vn + 0.5 * dt * k1n, Theta + 0.5 * dt * j1n)
+            k2n = fI(Voltage + 0.5 * dt * l1n, Current + 0.5 * dt * k1n, Theta + 0.5 * dt * j1n)
+            l2n = fV(Voltage + 0.5 * dt * l1n, Current + 0.5 * dt * k1n, Theta + 0.5 * dt * j1n)
+            j2n = ftheta(Voltage + 0.5 * dt * l1n, Current + 0.5 * dt * k1n, Theta + 0.5 * dt * j1n)
 
-            k3n = fI(X + 0.5 * dt * l2n, Vn + 0.5 * dt * k2n, Theta + 0.5 * dt * j2n)
-            l3n = fV(X + 0.5 * dt * l2n, Vn + 0.5 * dt * k2n, Theta + 0.5 * dt * j2n)
-            j3n = ftheta(X + 0.5 * dt * l2n, Vn + 0.5 * dt * k2n, Theta + 0.5 * dt * j2n)
+            k3n = fI(Voltage + 0.5 * dt * l2n, Current + 0.5 * dt * k2n, Theta + 0.5 * dt * j2n)
+            l3n = fV(Voltage + 0.5 * dt * l2n, Current + 0.5 * dt * k2n, Theta + 0.5 * dt * j2n)
+            j3n = ftheta(Voltage + 0.5 * dt * l2n, Current + 0.5 * dt * k2n, Theta + 0.5 * dt * j2n)
 
-            k4n = fI(X + l3n * dt, Vn + k3n * dt, Theta + j3n * dt)
-            l4n = fV(X + l3n * dt, Vn + k3n * dt, Theta + j3n * dt)
-            j4n = ftheta(X + l3n * dt, Vn + k3n * dt, Theta + j3n * dt)
+            k4n = fI(Voltage + l3n * dt, Current + k3n * dt, Theta + j3n * dt)
+            l4n = fV(Voltage + l3n * dt, Current + k3n * dt, Theta + j3n * dt)
+            j4n = ftheta(Voltage + l3n * dt, Current + k3n * dt, Theta + j3n * dt)
 
             ' calculate desired values
-            V = Vn + (1 / 6) * dt * (k1n + 2 * k2n + 2 * k3n + k4n)
-            Xn = X + (1 / 6) * dt * (l1n + 2 * l2n + 2 * l3n + l4n)
-            Thetan = Theta + (1 / 6) * dt * (j1n + 2 * j2n + 2 * j3n + j4n)
+            NextCurrent = Current + (1 / 6) * dt * (k1n + 2 * k2n + 2 * k3n + k4n)
+            NextVoltage = Voltage + (1 / 6) * dt * (l1n + 2 * l2n + 2 * l3n + l4n)
+            NextTheta = Theta + (1 / 6) * dt * (j1n + 2 * j2n + 2 * j3n + j4n)
             ' State is replaced only after all three sums, so every stage reads the same starting
             ' values.
-            Vn = V
-            X = Xn
-            Theta = Thetan
+            Current = NextCurrent
+            Voltage = NextVoltage
+            Theta = NextTheta
 
             ' allow other events to take place.
             Application.DoEvents()
