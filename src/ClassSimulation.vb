@@ -222,7 +222,7 @@ Public Class ClassSimulation
         End Set
     End Property
 
-    Public Property PeakCurrent() As Double
+    Public Property SaturationCurrent() As Double
         Get
             Return I0
         End Get

@@ -22,7 +22,7 @@ Public Class formSettings
 
         nudCycles.Value = Me.SimulationObject.OscilloscopeCycles
         nudTimeStep.Value = Me.SimulationObject.TimeIncrement
-        nudCurrent.Value = Me.SimulationObject.PeakCurrent
+        nudCurrent.Value = Me.SimulationObject.SaturationCurrent
         nudVoltage.Value = Me.SimulationObject.PeakVoltage
         nudResistance.Value = Me.SimulationObject.Resistance
         nudInductance.Value = Me.SimulationObject.Inductance
@@ -38,7 +38,7 @@ Public Class formSettings
 
         Me.SimulationObject.OscilloscopeCycles = nudCycles.Value
         Me.SimulationObject.TimeIncrement = nudTimeStep.Value
-        Me.SimulationObject.PeakCurrent = nudCurrent.Value
+        Me.SimulationObject.SaturationCurrent = nudCurrent.Value
         Me.SimulationObject.PeakVoltage = nudVoltage.Value
         Me.SimulationObject.Resistance = nudResistance.Value
         Me.SimulationObject.Inductance = nudInductance.Value
