@@ -27,10 +27,10 @@ Public Class formMain
 
         ' Enable the stop button
         buttonStop.Enabled = True
-        ' Canvas must exist before StartSimulation, whose first call is ClearCanvas.
         buttonStop.Focus()
 
         ' Initialize the Canvas object
+        ' Canvas must exist before StartSimulation, whose first call is ClearCanvas.
         Canvas = Graphics.FromImage(CanvasBitmap)
 
         ' Start the simulation
